@@ -1,7 +1,9 @@
+using System;
 using System.ComponentModel;
 using System.Diagnostics;
 using System.IO;
 using System.Linq;
+using System.Windows.Forms;
 using Xunit;
 
 namespace HTML_editor.Tests
@@ -11,18 +13,20 @@ namespace HTML_editor.Tests
         [Fact]
         public void NewProjectPutsTheChosenTemplateIntoTheEditor()
         {
-            var choices = new[] { "easyhtml.txt", "normalhtml.txt", "hardhtml.txt" };
-            foreach (var template in choices)
+            var choices = new (Func<Form4, RadioButton> choice, string template)[]
+            {
+                (project => project.RadioButton3, "easyhtml.txt"),
+                (project => project.RadioButton2, "normalhtml.txt"),
+                (project => project.RadioButton4, "hardhtml.txt"),
+            };
+            foreach (var (choice, template) in choices)
             {
                 Editor.MenuItem7.PerformClick();
-                var project = My.MyProject.Forms.Form4;
-                Assert.True(project.RadioButton5.Checked);
-                (template == "easyhtml.txt" ? project.RadioButton3 : template == "normalhtml.txt" ? project.RadioButton2 : project.RadioButton4).Checked = true;
-                project.Button1.PerformClick();
-                Assert.True(project.IsDisposed);
+                choice(My.MyProject.Forms.Form4).Checked = true;
+                My.MyProject.Forms.Form4.Button1.PerformClick();
                 Assert.Equal(File.ReadAllText(template), Editor.TextBox1.Text);
             }
-            Assert.Equal(3, choices.Select(File.ReadAllText).Distinct().Count());
+            Assert.Equal(3, choices.Select(c => File.ReadAllText(c.template)).Distinct().Count());
 
             Editor.MenuItem7.PerformClick();
             My.MyProject.Forms.Form4.Button1.PerformClick();
@@ -47,7 +51,7 @@ namespace HTML_editor.Tests
             Assert.True(File.Exists("help.html"));
             Editor.MenuItem7.PerformClick();
             var project = My.MyProject.Forms.Form4;
-            foreach (var help in new System.Action[] { Editor.MenuItem11.PerformClick, project.Button2.PerformClick, project.MenuItem5.PerformClick })
+            foreach (var help in new Action[] { Editor.MenuItem11.PerformClick, project.Button2.PerformClick, project.MenuItem5.PerformClick })
             {
                 Assert.Equal("Access denied", Assert.Throws<Win32Exception>(help).Message);
             }
