@@ -798,6 +798,7 @@ namespace HTML_editor {
                     TextBox1.Text = Str;
                 } catch (Exception ex) {
                     ProjectData.SetProjectError(ex);
+                    Interaction.MsgBox("The file could not be opened: " + ex.Message, MsgBoxStyle.OkOnly, null);
                     ProjectData.ClearProjectError();
                 } finally {
                     FileSystem.FileClose(1);
@@ -809,7 +810,7 @@ namespace HTML_editor {
             DialogResult result = SaveFileDialog1.ShowDialog();
             if (result == DialogResult.OK && SaveFileDialog1.FileName != "") {
                 FileSystem.FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1);
-                FileSystem.PrintLine(1, TextBox1.Text);
+                FileSystem.Print(1, TextBox1.Text);
                 FileSystem.FileClose(1);
             }
         }
@@ -871,6 +872,7 @@ namespace HTML_editor {
                     TextBox1.Text = Str;
                 } catch (Exception ex) {
                     ProjectData.SetProjectError(ex);
+                    Interaction.MsgBox("The file could not be opened: " + ex.Message, MsgBoxStyle.OkOnly, null);
                     ProjectData.ClearProjectError();
                 } finally {
                     FileSystem.FileClose(1);
@@ -885,7 +887,7 @@ namespace HTML_editor {
             DialogResult result = SaveFileDialog1.ShowDialog();
             if (result == DialogResult.OK && SaveFileDialog1.FileName != "") {
                 FileSystem.FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1);
-                FileSystem.PrintLine(1, TextBox1.Text);
+                FileSystem.Print(1, TextBox1.Text);
                 FileSystem.FileClose(1);
             }
         }

@@ -1,4 +1,7 @@
+using System;
+using System.Collections.Generic;
 using System.IO;
+using System.Windows.Forms;
 using Xunit;
 
 namespace HTML_editor.Tests
@@ -14,7 +17,7 @@ namespace HTML_editor.Tests
         }
 
         [Fact]
-        public void OpenPutsTheChosenFilesLinesInTheTextAndCancelLeavesIt()
+        public void OpenPutsTheChosenFilesLinesInTheTextAndCancelOrAnUnreadableFileLeavesIt()
         {
             var first = Path.GetTempFileName();
             var second = Path.GetTempFileName();
@@ -34,10 +37,28 @@ namespace HTML_editor.Tests
             Dialogs.Answer(dialog => Dialogs.Click(dialog, "Cancel"));
             Editor.MenuItem2.PerformClick();
             Assert.Equal("<p>\r\n", Editor.TextBox1.Text);
+
+            var messages = new List<string>();
+            Action<Form> tell = dialog =>
+            {
+                messages.Add(Dialogs.MessageText(dialog));
+                dialog.Close();
+            };
+            using (File.Open(first, FileMode.Open, FileAccess.Read, FileShare.None))
+            {
+                Dialogs.ChooseFile(first, "Open", tell);
+                Editor.Open.PerformClick();
+                Assert.Single(messages);
+                Dialogs.ChooseFile(first, "Open", tell);
+                Editor.MenuItem2.PerformClick();
+            }
+            Assert.Equal("<p>\r\n", Editor.TextBox1.Text);
+            Assert.Equal(2, messages.Count);
+            Assert.All(messages, message => Assert.StartsWith("The file could not be opened", message));
         }
 
         [Fact]
-        public void SaveAsWritesTheTextToTheChosenFileAndCancelWritesNothing()
+        public void SaveAsWritesJustTheTextToTheChosenFileAndCancelWritesNothing()
         {
             var folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName;
             Editor.TextBox1.Text = "<html></html>";
@@ -46,8 +67,8 @@ namespace HTML_editor.Tests
             Editor.Save.PerformClick();
             Dialogs.ChooseFile(Path.Combine(folder, "menu.html"), "Save");
             Editor.MenuItem4.PerformClick();
-            Assert.Equal("<html></html>\r\n", File.ReadAllText(Path.Combine(folder, "toolbar.html")));
-            Assert.Equal("<html></html>\r\n", File.ReadAllText(Path.Combine(folder, "menu.html")));
+            Assert.Equal("<html></html>", File.ReadAllText(Path.Combine(folder, "toolbar.html")));
+            Assert.Equal("<html></html>", File.ReadAllText(Path.Combine(folder, "menu.html")));
 
             Dialogs.Answer(dialog => Dialogs.Click(dialog, "Cancel"));
             Editor.Save.PerformClick();
