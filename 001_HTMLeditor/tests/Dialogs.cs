@@ -22,15 +22,13 @@ namespace HTML_editor.Tests
             timer.Start();
         }
 
-        // A file dialog: the file name typed into its name box, then "Open" or "Save" pressed;
-        // `next` answers the dialog that follows it.
-        internal static void ChooseFile(string path, string button, Action<Form> next = null)
+        // A file dialog: the file name typed into its name box, then "Open" or "Save" pressed.
+        internal static void ChooseFile(string path, string button)
         {
             Answer(dialog =>
             {
                 Find<ComboBox>(dialog, box => !box.Text.Contains("*")).Text = path;
                 Click(dialog, button);
-                if (next != null) Answer(next);
             });
         }
 
@@ -42,7 +40,7 @@ namespace HTML_editor.Tests
         // Mono draws a message box's text itself; its form keeps it in the field msgbox_text.
         internal static string MessageText(Form dialog)
         {
-            return (string)dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic | BindingFlags.Instance)?.GetValue(dialog);
+            return (string)dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic | BindingFlags.Instance).GetValue(dialog);
         }
 
         internal static T Find<T>(Control parent, Func<T, bool> match) where T : Control

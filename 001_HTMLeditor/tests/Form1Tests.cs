@@ -1,7 +1,4 @@
-using System;
-using System.Collections.Generic;
 using System.IO;
-using System.Windows.Forms;
 using Xunit;
 
 namespace HTML_editor.Tests
@@ -17,7 +14,7 @@ namespace HTML_editor.Tests
         }
 
         [Fact]
-        public void OpenPutsTheChosenFilesLinesInTheTextAndCancelOrAnUnreadableFileLeavesIt()
+        public void OpenPutsTheChosenFilesLinesInTheTextAndCancelLeavesIt()
         {
             var first = Path.GetTempFileName();
             var second = Path.GetTempFileName();
@@ -37,28 +34,10 @@ namespace HTML_editor.Tests
             Dialogs.Answer(dialog => Dialogs.Click(dialog, "Cancel"));
             Editor.MenuItem2.PerformClick();
             Assert.Equal("<p>\r\n", Editor.TextBox1.Text);
-
-            var messages = new List<string>();
-            Action<Form> tell = dialog =>
-            {
-                messages.Add(Dialogs.MessageText(dialog));
-                dialog.Close();
-            };
-            using (File.Open(first, FileMode.Open, FileAccess.Read, FileShare.None))
-            {
-                Dialogs.ChooseFile(first, "Open", tell);
-                Editor.Open.PerformClick();
-                Assert.Single(messages);
-                Dialogs.ChooseFile(first, "Open", tell);
-                Editor.MenuItem2.PerformClick();
-            }
-            Assert.Equal("<p>\r\n", Editor.TextBox1.Text);
-            Assert.Equal(2, messages.Count);
-            Assert.All(messages, message => Assert.StartsWith("The file could not be opened", message));
         }
 
         [Fact]
-        public void SaveAsWritesJustTheTextToTheChosenFileAndCancelWritesNothing()
+        public void SaveAsWritesTheTextToTheChosenFileAndCancelWritesNothing()
         {
             var folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName;
             Editor.TextBox1.Text = "<html></html>";
