@@ -10,34 +10,11 @@ namespace HTML_editor {
     [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public class Form1 : System.Windows.Forms.Form {
         private System.ComponentModel.IContainer components;
-        private static System.Collections.Generic.List<System.WeakReference> __ENCList = new System.Collections.Generic.List<System.WeakReference>();
 
         [global::System.Diagnostics.DebuggerNonUserCode()]
         public Form1() {
             Load += new System.EventHandler(Form1_Load);
-            __ENCAddToList(this);
             InitializeComponent();
-        }
-
-        [global::System.Diagnostics.DebuggerNonUserCode()]
-        private static void __ENCAddToList(object value) {
-            lock (__ENCList) {
-                if (__ENCList.Count == __ENCList.Capacity) {
-                    int index = 0;
-                    var loopTo = __ENCList.Count - 1;
-                    for (int i = 0; i <= loopTo; i++) {
-                        var wr = __ENCList[i];
-                        if (wr.IsAlive) {
-                            if (i != index)
-                                __ENCList[index] = __ENCList[i];
-                            index += 1;
-                        }
-                    }
-                    __ENCList.RemoveRange(index, __ENCList.Count - index);
-                    __ENCList.Capacity = __ENCList.Count;
-                }
-                __ENCList.Add(new System.WeakReference(RuntimeHelpers.GetObjectValue(value)));
-            }
         }
 
         [global::System.Diagnostics.DebuggerNonUserCode()]
