@@ -825,13 +825,12 @@ namespace HTML_editor {
         }
 
         private void FontToolStripMenuItem_Click(object sender, EventArgs e) {
-            var aaa = new FontDialog();
+            var fontDialog = new FontDialog();
             try {
-                aaa.ShowDialog();
-                TextBox1.Font = aaa.Font;
+                fontDialog.ShowDialog();
+                TextBox1.Font = fontDialog.Font;
             } catch (Exception ex) {
                 ProjectData.SetProjectError(ex);
-                var ex2 = ex;
                 ProjectData.ClearProjectError();
             }
         }
@@ -913,13 +912,12 @@ namespace HTML_editor {
         }
 
         private void MenuItem26_Click(object sender, EventArgs e) {
-            var aaa = new FontDialog();
+            var fontDialog = new FontDialog();
             try {
-                aaa.ShowDialog();
-                TextBox1.Font = aaa.Font;
+                fontDialog.ShowDialog();
+                TextBox1.Font = fontDialog.Font;
             } catch (Exception ex) {
                 ProjectData.SetProjectError(ex);
-                var ex2 = ex;
                 ProjectData.ClearProjectError();
             }
         }
@@ -939,13 +937,12 @@ namespace HTML_editor {
         }
 
         private void MenuItem25_Click(object sender, EventArgs e) {
-            var aaa = new FontDialog();
+            var fontDialog = new FontDialog();
             try {
-                if (aaa.ShowDialog() == DialogResult.OK)
-                    TextBox1.Font = aaa.Font;
+                if (fontDialog.ShowDialog() == DialogResult.OK)
+                    TextBox1.Font = fontDialog.Font;
             } catch (Exception ex) {
                 ProjectData.SetProjectError(ex);
-                var ex2 = ex;
                 ProjectData.ClearProjectError();
             }
         }
