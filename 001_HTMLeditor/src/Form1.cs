@@ -4,7 +4,6 @@ using System.Drawing;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
-using Microsoft.VisualBasic.CompilerServices;
 
 namespace HTML_editor {
     [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
@@ -753,9 +752,7 @@ namespace HTML_editor {
                         Str = Str + NewLine + "\r\n";
                     }
                     TextBox1.Text = Str;
-                } catch (Exception ex) {
-                    ProjectData.SetProjectError(ex);
-                    ProjectData.ClearProjectError();
+                } catch (Exception) {
                 } finally {
                     FileSystem.FileClose(1);
                 }
@@ -774,9 +771,7 @@ namespace HTML_editor {
                     }
                     TextBox1.Text = Str;
                 } catch (Exception ex) {
-                    ProjectData.SetProjectError(ex);
                     Interaction.MsgBox("The file could not be opened: " + ex.Message, MsgBoxStyle.OkOnly, null);
-                    ProjectData.ClearProjectError();
                 } finally {
                     FileSystem.FileClose(1);
                 }
@@ -811,9 +806,7 @@ namespace HTML_editor {
                         Str = Str + NewLine + "\r\n";
                     }
                     TextBox1.Text = Str;
-                } catch (Exception ex) {
-                    ProjectData.SetProjectError(ex);
-                    ProjectData.ClearProjectError();
+                } catch (Exception) {
                 } finally {
                     FileSystem.FileClose(1);
                 }
@@ -829,9 +822,7 @@ namespace HTML_editor {
             try {
                 fontDialog.ShowDialog();
                 TextBox1.Font = fontDialog.Font;
-            } catch (Exception ex) {
-                ProjectData.SetProjectError(ex);
-                ProjectData.ClearProjectError();
+            } catch (Exception) {
             }
         }
 
@@ -847,9 +838,7 @@ namespace HTML_editor {
                     }
                     TextBox1.Text = Str;
                 } catch (Exception ex) {
-                    ProjectData.SetProjectError(ex);
                     Interaction.MsgBox("The file could not be opened: " + ex.Message, MsgBoxStyle.OkOnly, null);
-                    ProjectData.ClearProjectError();
                 } finally {
                     FileSystem.FileClose(1);
                 }
@@ -916,9 +905,7 @@ namespace HTML_editor {
             try {
                 fontDialog.ShowDialog();
                 TextBox1.Font = fontDialog.Font;
-            } catch (Exception ex) {
-                ProjectData.SetProjectError(ex);
-                ProjectData.ClearProjectError();
+            } catch (Exception) {
             }
         }
 
@@ -941,9 +928,7 @@ namespace HTML_editor {
             try {
                 if (fontDialog.ShowDialog() == DialogResult.OK)
                     TextBox1.Font = fontDialog.Font;
-            } catch (Exception ex) {
-                ProjectData.SetProjectError(ex);
-                ProjectData.ClearProjectError();
+            } catch (Exception) {
             }
         }
 
