@@ -224,7 +224,7 @@ namespace HTML_editor {
             get { return _Open; }
             [global::System.Diagnostics.DebuggerNonUserCode(), global::System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.Synchronized)]
             set {
-                var handler = new System.EventHandler(ToolStripButton1_Click);
+                var handler = new System.EventHandler(Open_Click);
                 if (_Open != null) {
                     _Open.Click -= handler;
                 }
@@ -241,7 +241,7 @@ namespace HTML_editor {
             get { return _Save; }
             [global::System.Diagnostics.DebuggerNonUserCode(), global::System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.Synchronized)]
             set {
-                var handler = new System.EventHandler(ToolStripButton2_Click);
+                var handler = new System.EventHandler(Save_Click);
                 if (_Save != null) {
                     _Save.Click -= handler;
                 }
@@ -667,7 +667,7 @@ namespace HTML_editor {
             get { return _ToolStripButton1; }
             [global::System.Diagnostics.DebuggerNonUserCode(), global::System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.Synchronized)]
             set {
-                var handler = new System.EventHandler(ToolStripButton1_Click_1);
+                var handler = new System.EventHandler(ToolStripButton1_Click);
                 if (_ToolStripButton1 != null) {
                     _ToolStripButton1.Click -= handler;
                 }
@@ -759,7 +759,7 @@ namespace HTML_editor {
             }
         }
 
-        private void ToolStripButton1_Click(object sender, EventArgs e) {
+        private void Open_Click(object sender, EventArgs e) {
             string Str = "";
             DialogResult result = OpenFileDialog1.ShowDialog();
             if ((result == DialogResult.OK && OpenFileDialog1.FileName != "")) {
@@ -778,7 +778,7 @@ namespace HTML_editor {
             }
         }
 
-        private void ToolStripButton2_Click(object sender, EventArgs e) {
+        private void Save_Click(object sender, EventArgs e) {
             DialogResult result = SaveFileDialog1.ShowDialog();
             if (result == DialogResult.OK && SaveFileDialog1.FileName != "") {
                 FileSystem.FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1);
@@ -912,7 +912,7 @@ namespace HTML_editor {
         private void VScrollBar1_Scroll(object sender, ScrollEventArgs e) {
         }
 
-        private void ToolStripButton1_Click_1(object sender, EventArgs e) {
+        private void ToolStripButton1_Click(object sender, EventArgs e) {
             TextBox1.Undo();
         }
 
