@@ -744,10 +744,10 @@ namespace HTML_editor {
         private void ToolStripMenuItem1_Click(object sender, EventArgs e) {
             string Str = "";
             OpenFileDialog1.ShowDialog();
-            if ((OpenFileDialog1.FileName != "")) {
+            if (OpenFileDialog1.FileName != "") {
                 try {
                     FileSystem.FileOpen(1, OpenFileDialog1.FileName, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1);
-                    while ((FileSystem.EOF(1) == false)) {
+                    while (FileSystem.EOF(1) == false) {
                         string NewLine = FileSystem.LineInput(1);
                         Str = Str + NewLine + "\r\n";
                     }
@@ -762,10 +762,10 @@ namespace HTML_editor {
         private void Open_Click(object sender, EventArgs e) {
             string Str = "";
             DialogResult result = OpenFileDialog1.ShowDialog();
-            if ((result == DialogResult.OK && OpenFileDialog1.FileName != "")) {
+            if (result == DialogResult.OK && OpenFileDialog1.FileName != "") {
                 try {
                     FileSystem.FileOpen(1, OpenFileDialog1.FileName, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1);
-                    while ((FileSystem.EOF(1) == false)) {
+                    while (FileSystem.EOF(1) == false) {
                         string NewLine = FileSystem.LineInput(1);
                         Str = Str + NewLine + "\r\n";
                     }
@@ -798,10 +798,10 @@ namespace HTML_editor {
         private void OpenToolStripMenuItem_Click(object sender, EventArgs e) {
             string Str = "";
             OpenFileDialog1.ShowDialog();
-            if ((OpenFileDialog1.FileName != "")) {
+            if (OpenFileDialog1.FileName != "") {
                 try {
                     FileSystem.FileOpen(1, OpenFileDialog1.FileName, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1);
-                    while ((FileSystem.EOF(1) == false)) {
+                    while (FileSystem.EOF(1) == false) {
                         string NewLine = FileSystem.LineInput(1);
                         Str = Str + NewLine + "\r\n";
                     }
@@ -829,10 +829,10 @@ namespace HTML_editor {
         private void MenuItem2_Click(object sender, EventArgs e) {
             string Str = "";
             DialogResult result = OpenFileDialog1.ShowDialog();
-            if ((result == DialogResult.OK && OpenFileDialog1.FileName != "")) {
+            if (result == DialogResult.OK && OpenFileDialog1.FileName != "") {
                 try {
                     FileSystem.FileOpen(1, OpenFileDialog1.FileName, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1);
-                    while ((FileSystem.EOF(1) == false)) {
+                    while (FileSystem.EOF(1) == false) {
                         string NewLine = FileSystem.LineInput(1);
                         Str = Str + NewLine + "\r\n";
                     }
@@ -944,8 +944,7 @@ namespace HTML_editor {
         }
 
         private void Form1_Load(object sender, EventArgs e) {
-            var fs = new System.Drawing.Font(this.Font.FontFamily, this.FontHeight + 6, System.Drawing.FontStyle.Regular);
-            TextBox1.Font = fs;
+            TextBox1.Font = new System.Drawing.Font(this.Font.FontFamily, this.FontHeight + 6, System.Drawing.FontStyle.Regular);
         }
         private void MenuItem27_Click(object sender, EventArgs e) {
             Interaction.MsgBox("Sorry the HTML tag Library is not added yet, We will try to add it in the up comming updates.", MsgBoxStyle.OkOnly, null);
