@@ -1,11 +1,8 @@
 using System;
-using System.Collections.Generic;
 using System.ComponentModel;
 using System.Diagnostics;
 using System.Drawing;
 using System.Windows.Forms;
-using HTML_editor.My;
-using HTML_editor.My.Resources;
 
 namespace HTML_editor
 {
@@ -344,17 +341,17 @@ namespace HTML_editor
         {
             if (this.RadioButton3.Checked)
             {
-                HTML_editor.My.MyProject.Forms.Form1.TextBox1.Text = HTML_editor.My.MyProject.Computer.FileSystem.ReadAllText("easyhtml.txt").ToString();
+                HTML_editor.My.MyProject.Forms.Form1.TextBox1.Text = HTML_editor.My.MyProject.Computer.FileSystem.ReadAllText("easyhtml.txt");
             }
 
             if (this.RadioButton2.Checked)
             {
-                HTML_editor.My.MyProject.Forms.Form1.TextBox1.Text = HTML_editor.My.MyProject.Computer.FileSystem.ReadAllText("normalhtml.txt").ToString();
+                HTML_editor.My.MyProject.Forms.Form1.TextBox1.Text = HTML_editor.My.MyProject.Computer.FileSystem.ReadAllText("normalhtml.txt");
             }
 
             if (this.RadioButton4.Checked)
             {
-                HTML_editor.My.MyProject.Forms.Form1.TextBox1.Text = HTML_editor.My.MyProject.Computer.FileSystem.ReadAllText("hardhtml.txt").ToString();
+                HTML_editor.My.MyProject.Forms.Form1.TextBox1.Text = HTML_editor.My.MyProject.Computer.FileSystem.ReadAllText("hardhtml.txt");
             }
 
             if (this.RadioButton5.Checked)

@@ -37,5 +37,3 @@ namespace HTML_editor.My
         }
     }
 }
-
-namespace HTML_editor.My.Resources { }
